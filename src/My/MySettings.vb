@@ -1,0 +1,11 @@
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleName()>
+    Friend Module MySettingsProperty
+        Friend ReadOnly Property Settings() As MySettings
+            Get
+                Return MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
