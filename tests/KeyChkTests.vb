@@ -14,4 +14,21 @@ Public Class KeyChkTests
             Marshal.FreeHGlobal(buffer)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ButtonShowsTheRecordThatKeyChkReturns()
+        Using form As New Form1
+            form.Show()
+            form.FuncCode.Value = 7
+            form.ScbId.Text = "ABCDEF"
+            form.ProdId.Text = "PROD1"
+            form.CallKeyChk.PerformClick()
+            Dim lines = form.Result.Lines
+            Assert.Contains("Err_Code = 1", lines)
+            Assert.Contains("Func_Code = 7", lines)
+            Assert.Contains("SCB_ID = ABCD", lines)
+            Assert.Contains("Prod_ID = PROD1", lines)
+            Assert.Contains("Reg_Name = ", lines)
+        End Using
+    End Sub
 End Class
